@@ -74,14 +74,22 @@ Public Class Form1
             If My.Computer.FileSystem.FileExists("C:\Program Files\Mozilla Firefox\firefox.exe") Then
             Else
                 If MsgBox("ඔබගේ පරිගණකයේ Mozilla Firefox මෘදුකාංගය ස්ථාපනය කර නොමැත. එය අන්තර්ජාලයෙන් ලබාගැනීමට ඔබට අවශ්‍ය ද?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
-                    System.Diagnostics.Process.Start("https://drive.google.com/open?id=FIREFOX_FILE_ID")
+                    Try
+                        System.Diagnostics.Process.Start("https://drive.google.com/open?id=FIREFOX_FILE_ID")
+                    Catch ex As Exception
+                        MsgBox("https://drive.google.com/open?id=FIREFOX_FILE_ID" & vbCrLf & ex.Message, MsgBoxStyle.Critical)
+                    End Try
                 End If
             End If
 
             If My.Computer.FileSystem.FileExists("C:\Program Files\SinhalaTamil IME\SinhalaTamil IME.exe") Then
             Else
                 If MsgBox("ඔබගේ පරිගණකයේ SinhalaTamil IME මෘදුකාංගය ස්ථාපනය කර නොමැත. එය අන්තර්ජාලයෙන් ලබාගැනීමට ඔබට අවශ්‍ය ද?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
-                    System.Diagnostics.Process.Start("https://drive.google.com/open?id=IME_FILE_ID")
+                    Try
+                        System.Diagnostics.Process.Start("https://drive.google.com/open?id=IME_FILE_ID")
+                    Catch ex As Exception
+                        MsgBox("https://drive.google.com/open?id=IME_FILE_ID" & vbCrLf & ex.Message, MsgBoxStyle.Critical)
+                    End Try
                 End If
             End If
 
@@ -96,11 +104,11 @@ Public Class Form1
 
     Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
         Try
-            ' If the page fails to open, the error is ignored and closing the main form still ends
+            ' If the page fails to open, the user is told why, and closing the main form still ends
             ' the application.
             Process.Start("data\indx.html")
         Catch ex As Exception
-
+            MsgBox("data\indx.html" & vbCrLf & ex.Message, MsgBoxStyle.Critical)
         End Try
 
         Me.Close()

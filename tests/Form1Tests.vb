@@ -12,22 +12,22 @@ Public Class Form1Tests
         Return True
     End Function
 
-    ' Presses No on each message box that opens, and notes the logo's width at that moment.
-    Private Shared Function AnswerNo(form As Form1) As List(Of Integer)
-        Dim widths As New List(Of Integer)
+    ' Presses the reply, or else OK, on each message box that opens, and notes the logo's width and the button.
+    Private Shared Function AnswerBoxes(form As Form1, reply As String) As List(Of String)
+        Dim answers As New List(Of String)
         Dim answerer As New Timer With {.Interval = 50}
         AddHandler answerer.Tick,
             Sub()
                 For Each box In Application.OpenForms.OfType(Of Form).Where(Function(f) f.Modal).ToList()
-                    For Each no In box.Controls.OfType(Of Button).Where(Function(b) b.Text = "No").ToList()
-                        widths.Add(form.PictureBox1.Width)
-                        no.PerformClick()
+                    For Each answer In box.Controls.OfType(Of Button).Where(Function(b) b.Text = reply OrElse b.Text = "OK").ToList()
+                        answers.Add(form.PictureBox1.Width & " " & answer.Text)
+                        answer.PerformClick()
                     Next
                 Next
             End Sub
         AddHandler form.Disposed, Sub() answerer.Dispose()
         answerer.Start()
-        Return widths
+        Return answers
     End Function
 
     <Fact>
@@ -74,7 +74,7 @@ Public Class Form1Tests
         Using form As New Form1
             Dim widths As New List(Of Integer)
             AddHandler form.log_ld.Tick, Sub() widths.Add(form.PictureBox1.Width)
-            Dim answeredAt = AnswerNo(form)
+            Dim answeredAt = AnswerBoxes(form, "No")
             form.Show()
             Assert.True(PumpUntil(Function() form.Button1.Visible))
 
@@ -87,18 +87,31 @@ Public Class Form1Tests
             Next
             expected.Add(383)
             Assert.Equal(expected, widths)
-            Assert.Equal({383, 383}, answeredAt)
+            Assert.Equal({"383 No", "383 No"}, answeredAt)
             Assert.True(form.Label2.Visible)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LogoSlide_TellsWhenADownloadCannotOpenAndGoesOn()
+        Using form As New Form1
+            Dim answers = AnswerBoxes(form, "Yes")
+            form.Show()
+            ' Mono runs no opener for a download, so each Yes is followed by an error box.
+            Assert.True(PumpUntil(Function() form.Button1.Visible))
+            Assert.Equal({"383 Yes", "383 OK", "383 Yes", "383 OK"}, answers)
         End Using
     End Sub
 
     <Fact>
     Public Sub Enter_ClosesWindowBesideThePage()
         Using form As New Form1
-            AnswerNo(form)
+            Dim answers = AnswerBoxes(form, "No")
             form.Show()
             Assert.True(PumpUntil(Function() form.Button1.Visible))
             form.Button1.PerformClick()
+            ' Mono runs no opener for the page, so the user is told before the window closes.
+            Assert.Equal({"383 No", "383 No", "383 OK"}, answers)
             Assert.True(form.IsDisposed)
             Assert.True(File.Exists(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data", "indx.html")))
         End Using
